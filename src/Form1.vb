@@ -115,6 +115,7 @@ Partial Public Class Form1
 			ChDir(strProjPathPIN)
 			If blnError Then
 				blnError = False
+				intErrCheck = 4
 				MkDir(strProjPathPIN)
 				strMsg = "Creating PIN Folder - " & strProjPathPIN
 				txtOut.Text = txtOut.Text & strMsg & vbCrLf
@@ -129,6 +130,7 @@ Partial Public Class Form1
 			ChDir(strProjPathPIN)
 			If blnError Then
 				blnError = False
+				intErrCheck = 4
 				MkDir(strProjPathPIN)
 				strMsg = "Creating PIN Folder - " & strProjPathPIN
 				txtOut.Text = txtOut.Text & strMsg & vbCrLf
