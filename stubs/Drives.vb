@@ -16,8 +16,9 @@ Module Drives
 	
 	Public Sub MkDir(ByVal strDrivePath As String)
 		' Error 75 where the folder exists, as the Windows run-time library gives.
-		If System.IO.Directory.Exists(OnDisk(strDrivePath)) Then Err.Raise(75)
-		Microsoft.VisualBasic.FileSystem.MkDir(OnDisk(strDrivePath))
+		Dim strFolder As String = OnDisk(strDrivePath)
+		If System.IO.Directory.Exists(strFolder) Then Err.Raise(75)
+		Microsoft.VisualBasic.FileSystem.MkDir(strFolder)
 	End Sub
 	
 	Public Sub FileOpen(ByVal intFileNumber As Integer, ByVal strDrivePath As String, ByVal Mode As OpenMode)
