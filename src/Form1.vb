@@ -149,6 +149,7 @@ Partial Public Class Form1
 		strProjTownPin = strProjPathPIN & strProjTownPin
 		intErrCheck = 5
 		' At stage 5, error 75 from MkDir means the town folder exists. It is logged and reused.
+		strErrPath = strProjTownPin
 		MkDir(strProjTownPin)
 		strProjPath = strProjTownPin & strPINdecimal & "\"
 		' Example: BATH12345 becomes BATH12345_00, the PCF file name without extension.
@@ -156,13 +157,14 @@ Partial Public Class Form1
 		
 		intErrCheck = 6
 		' At stage 6 an existing decimal folder ends the run before any file is written into it.
+		strErrPath = strProjPath
 		MkDir(strProjPath)
 		strMsg = "Creating Folder - " & strProjPath
 		txtOut.Text = txtOut.Text & strMsg & vbCrLf
 		txtOut.Refresh()
 		
-		' Stages 7 to 13 all fall to Case Else, which reports strErrPath. Set it before each
-		' MkDir.
+		' Stages 7 to 13, and errors other than 75 at stages 5 and 6, end in the report after the
+		' Select, which names strErrPath. Set it before each MkDir.
 		intErrCheck = intErrCheck + 1
 		strProjPathSTD = strProjPath & "InRoadsSTD\"
 		strErrPath = strProjPathSTD
@@ -221,8 +223,7 @@ Partial Public Class Form1
 		
 		'move to Files functions subs
 		intErrCheck = 50
-		' CopyFiles runs under its own On Error Resume Next, so its failures are not reported
-		' through stage 50.
+		' CopyFiles has no handler of its own: its failures are reported through stage 50.
 		CopyFiles()
 		
 		strMsg = "Finished project " & strProjPath
@@ -276,6 +277,8 @@ errHandler:
 				End If
 				
 			Case 50 'move to Files functions subs
+				' Closes the PCF files that an error left open, so the next run can open them again.
+				FileClose()
 				strMsg = "An Error Occured:" & vbCrLf
 				strMsg = strMsg & "Error Number= " & Err.Number & vbCrLf
 				strMsg = strMsg & "Error Description= " & Err.Description & vbCrLf
@@ -284,22 +287,20 @@ errHandler:
 				Err.Clear()
 				Exit Sub
 				
-			Case Else
-				strMsg = strErrPath & " Unable to Create Folder" & vbCrLf
-				strMsg = strMsg & "Error Number= " & Err.Number & vbCrLf
-				strMsg = strMsg & "Error Description= " & Err.Description
-				txtOut.Text = txtOut.Text & strMsg & vbCrLf
-				txtOut.Refresh()
-				Err.Clear()
-				Exit Sub
 		End Select
+		strMsg = strErrPath & " Unable to Create Folder" & vbCrLf
+		strMsg = strMsg & "Error Number= " & Err.Number & vbCrLf
+		strMsg = strMsg & "Error Description= " & Err.Description
+		txtOut.Text = txtOut.Text & strMsg & vbCrLf
+		txtOut.Refresh()
+		Err.Clear()
+		Exit Sub
 	End Sub
 	
 	
 	Sub CopyFiles()
-		' A missing master, seed or template file does not stop this routine. Every progress
-		' message is still written.
-		On Error Resume Next
+		' A missing master, seed or template file raises an error that ends the run at stage 50 in
+		' CreateFolders, so no progress message follows it.
 		
 		Dim xPCF As String
 		Dim localPCF As String

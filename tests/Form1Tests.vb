@@ -91,6 +91,14 @@ Public Class Form1Tests
 		Assert.Equal({"#NEW BATH12345_00.pcf", strMaster(1), "PROJPATH=$(PROJDISK1)/PIN/NEW BATH12345/00", "_USTN_PROJECTDESCR = NEW BATH - Route - Scope", "PCF_PINNUMBER = 12345.00", "PCF_TOWNNAME = NEW BATH"},
 			File.ReadAllLines(OnStart("C:/!msproj/NEW BATH12345_00.pcf")))
 		Assert.EndsWith("Finished project C:\pin\NEW BATH12345\00\" & vbCrLf, strLog)
+		
+		' An empty master stops the run with the error; the next run can open the PCF files again.
+		File.WriteAllText(OnStart("C:/!msproj/MAST_US_00.txt"), "")
+		strLog = Create(frm, "New_Bath", "12345", "01")
+		Assert.Contains("GPS\" & vbCrLf & "An Error Occured:" & vbCrLf & "Error Number= ", strLog)
+		Assert.DoesNotContain("Finished project", strLog)
+		File.WriteAllLines(OnStart("C:/!msproj/MAST_US_00.txt"), strMaster)
+		Assert.EndsWith("Finished project C:\pin\NEW BATH12345\02\" & vbCrLf, Create(frm, "New_Bath", "12345", "02"))
 	End Sub
 	
 	<Fact>
@@ -106,6 +114,12 @@ Public Class Form1Tests
 		strLog = Create(frm, "New_Bath", "12345", "01")
 		Assert.EndsWith("C:\pin\NEW BATH12345\01\ Unable to Create Folder" & vbCrLf & "Local Folder Already Exists." & vbCrLf, strLog)
 		Assert.False(File.Exists(OnStart("C:/!msproj/NEW BATH12345_01.pcf")))
+		
+		' A file where the town or the decimal folder should be: the folder is named in the report.
+		File.WriteAllText(OnStart("C:/pin/BATH777"), "")
+		Assert.Contains("C:\pin\BATH777\ Unable to Create Folder" & vbCrLf & "Error Number= ", Create(frm, "Bath", "777", "02"))
+		File.WriteAllText(OnStart("C:/pin/NEW BATH12345/02"), "")
+		Assert.Contains("C:\pin\NEW BATH12345\02\ Unable to Create Folder" & vbCrLf & "Error Number= ", Create(frm, "New_Bath", "12345", "02"))
 	End Sub
 	
 	<Fact>
